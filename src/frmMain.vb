@@ -44,9 +44,7 @@ Public Class frmMain
                 </body>
             </smil>
 
-        ' ZunePath must end in a separator. The Find button adds one, but a typed path without it
-        ' is joined straight onto the file name.
-        xDocument.Save(ZunePath & txtZunePlaylistName.Text & ".zpl")
+        xDocument.Save(System.IO.Path.Combine(ZunePath, txtZunePlaylistName.Text & ".zpl"))
 
         MsgBox("Zune playlist created", MsgBoxStyle.Information, "Playlist Saved")
     End Sub
