@@ -27,20 +27,23 @@ Public Class frmMain
         End If
 
 
-        ' The head meta values are fixed text; only the title and the media list vary.
+        ' The generator, duration and rating meta values are fixed text; the item count, title
+        ' and media list come from the chosen playlist.
+        Dim media = GetMediaElements(cboiTunesPlaylist.SelectedItem).ToList()
+
         Dim xDocument = _
             <?xml version="1.0"?>
             <?zpl version="2.0"?>
             <smil>
                 <head>
                     <meta name="generator" content="Zune -- 2.1.888.2"/>
-                    <meta name="itemCount" content='2'/>
+                    <meta name="itemCount" content=<%= media.Count %>/>
                     <meta name="totalDuration" content='553825'/>
                     <meta name="averageRating" content='0'/>
                     <title><%= txtZunePlaylistName.Text %></title>
                 </head>
                 <body>
-                    <seq><%= GetMediaElements(cboiTunesPlaylist.SelectedItem) %></seq>
+                    <seq><%= media %></seq>
                 </body>
             </smil>
 
@@ -68,7 +71,7 @@ Public Class frmMain
                Let location = key.ElementsAfterSelf("string").Value _
                Let firstColon = location.IndexOf(":") _
                Let index = location.IndexOf(":", firstColon + 1) _
-               Let newLocation = location.Substring(index - 1) _
+               Let newLocation = If(index < 0, location.Replace("//localhost//", "//"), location.Substring(index - 1)) _
                Let file = New Uri(Uri.UnescapeDataString(newLocation)).LocalPath _
                Select <media src=<%= file %> tid=<%= System.Guid.NewGuid() %>/>
 

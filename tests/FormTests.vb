@@ -12,12 +12,13 @@ Public Class FormTests
     <key>101</key><dict><key>Track ID</key><integer>101</integer><key>Location</key><string>file://localhost/C:/Users/ann/Music/Band/First%20Song.mp3</string></dict>
     <key>102</key><dict><key>Track ID</key><integer>102</integer><key>Location</key><string>file://localhost/C:/Users/ann/Music/Band/Second.mp3</string></dict>
     <key>103</key><dict><key>Track ID</key><integer>103</integer><key>Location</key><string>file://localhost/D:/Other/Third.wma</string></dict>
+    <key>104</key><dict><key>Track ID</key><integer>104</integer><key>Location</key><string>file://localhost//nas/Music/Fourth%20One.mp3</string></dict>
   </dict>
   <key>Playlists</key><array>
     <dict><key>Name</key><string>Library</string><key>Playlist ID</key><integer>1</integer>
       <key>Playlist Items</key><array><dict><key>Track ID</key><integer>101</integer></dict><dict><key>Track ID</key><integer>102</integer></dict></array></dict>
     <dict><key>Name</key><string>Party</string><key>Playlist ID</key><integer>2</integer>
-      <key>Playlist Items</key><array><dict><key>Track ID</key><integer>103</integer></dict><dict><key>Track ID</key><integer>101</integer></dict></array></dict>
+      <key>Playlist Items</key><array><dict><key>Track ID</key><integer>103</integer></dict><dict><key>Track ID</key><integer>104</integer></dict><dict><key>Track ID</key><integer>101</integer></dict></array></dict>
   </array>
 </dict></plist>"
 
@@ -148,7 +149,7 @@ Public Class FormTests
                          End Using
                          Dim zpl = XDocument.Load(Path.Combine(folder, "Road Trip.zpl"))
                          Assert.Equal("Road Trip", zpl.Root.<head>.<title>.Value)
-                         Assert.Equal({"D:\Other\Third.wma", "C:\Users\ann\Music\Band\First Song.mp3"},
+                         Assert.Equal({"D:\Other\Third.wma", "\\nas\Music\Fourth One.mp3", "C:\Users\ann\Music\Band\First Song.mp3"},
                                       zpl.Root...<media>.Select(Function(media) media.@src).ToArray())
                      End Sub)
     End Sub
