@@ -56,17 +56,17 @@ Public Class frmMain
 
         ' The playlist name is the first string element before its "Playlist ID" key; only the
         ' first playlist with that name is used.
-        Dim iTuneKey = From key In iTuneLib...<key> _
+        Dim iTunePlaylist = From key In iTuneLib...<key> _
                       Where key.Value = "Playlist ID" AndAlso key.ElementsBeforeSelf("string").Value = playListName _
                       Select key.Parent
 
         ' Walks the playlist's track IDs in array order and pairs each with the library's track
         ' key of the same text, so the output keeps the playlist order.
-        Dim iTuneTrackID = From mediaID In iTuneKey(0).<array>...<integer>, key In iTuneLib.<dict>.<dict>.<key> _
+        Dim iTuneTrack = From mediaID In iTunePlaylist(0).<array>...<integer>, key In iTuneLib.<dict>.<dict>.<key> _
                            Where mediaID.Value = key.Value _
                            Select key.ElementsAfterSelf("dict")(0)
 
-        Return From key In iTuneTrackID.Elements("key") _
+        Return From key In iTuneTrack.Elements("key") _
                Where key.Value = "Location" _
                Let location = key.ElementsAfterSelf("string").Value _
                Let firstColon = location.IndexOf(":") _
